@@ -1,10 +1,5 @@
-' Stand-in for the host's part of Word: it opens a document from a UTF-8 text file (one paragraph a
-' line, all of it selected, as Ctrl+A would), loads the add-in and creates its ThisAddIn as Word does,
-' raises the ribbon's Load as Word does when it shows the ribbon, and then prints the ribbon or presses
-' the button named; last it prints the document.
-Imports Microsoft.Office.Interop.Word
-Imports Microsoft.Office.Tools.Ribbon
-
+' Stand-in for Word, the program: it opens a text file (a paragraph a line, all selected), loads the
+' add-in as Word does and shows its ribbon, presses the button named, and prints the document.
 Public Class StandInWord
     ''' <summary>The add-in's assembly, as Word finds it registered.</summary>
     Private Const AddIn = "part"

@@ -15,7 +15,7 @@ Namespace Microsoft.Office.Interop.Word
         Public ReadOnly Property ActiveDocument As New Document(Me)
         Public ReadOnly Property Selection As New Selection(Me)
 
-        ''' <summary>Runs the macro of that name: a Public Sub of a Visual Basic Module in a loaded assembly.</summary>
+        ''' <summary>Runs a Public Sub of that name in a loaded Visual Basic Module.</summary>
         Public Sub Run(ByVal macroName As String)
             For Each assembly In AppDomain.CurrentDomain.GetAssemblies()
                 For Each type In assembly.GetTypes()
@@ -27,7 +27,7 @@ Namespace Microsoft.Office.Interop.Word
                     End If
                 Next
             Next
-            Throw New MissingMethodException("Unable to run the specified macro: " & macroName)
+            Throw New MissingMethodException(macroName)
         End Sub
     End Class
 
