@@ -86,6 +86,7 @@ Public Class Ribbon1
         Dim frmDialog As New Form2
         ' Modal, so this returns only after the dialog is closed.
         frmDialog.ShowDialog()
+        frmDialog.Dispose()
 
     End Sub
 End Class
